@@ -1,0 +1,44 @@
+Option Strict On
+Option Explicit On
+
+Imports System
+
+<Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "2.0.0.0"), _
+ Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+Friend Class Resources
+    
+    Private Shared resourceMan As Global.System.Resources.ResourceManager
+    
+    Private Shared resourceCulture As Global.System.Globalization.CultureInfo
+    
+    <Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1811:AvoidUncalledPrivateCode")> _
+    Friend Sub New()
+        MyBase.New
+    End Sub
+    
+    <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Friend Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+        Get
+            ' There is no lock, so concurrent first calls may each build a manager; the last one
+            ' stored is kept.
+            If Object.ReferenceEquals(resourceMan, Nothing) Then
+                ' Created on first use. The name "haridan.Resources" must match the embedded
+                ' resource, or lookups throw MissingManifestResourceException.
+                Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("haridan.Resources", GetType(Resources).Assembly)
+                resourceMan = temp
+            End If
+            Return resourceMan
+        End Get
+    End Property
+    
+    <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Friend Shared Property Culture() As Global.System.Globalization.CultureInfo
+        Get
+            ' Nothing means lookups follow the current UI culture.
+            Return resourceCulture
+        End Get
+        Set
+            resourceCulture = value
+        End Set
+    End Property
+End Class

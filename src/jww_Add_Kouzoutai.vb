@@ -1,0 +1,126 @@
+''' <summary>
+''' These are value types, so assignment copies. Changing a copy taken from an array leaves the
+''' array element unchanged.
+''' </summary>
+Module jww_Add_Kouzoutai
+    '=========================================================================
+    Structure beam
+        Dim dblWide As Double           '幅
+        Dim dblHight As Double          '高さ
+        Dim dblLevel As Double          'レベル
+        ''' <summary>
+        ''' Strings are Nothing in a new value until they are assigned.
+        ''' </summary>
+        Dim strName As String           '設計条件文字
+    End Structure
+    '=========================================================================
+    Structure Ten_Mark
+        ''' <summary>
+        ''' Byte fields hold 0 to 255; assigning a value outside that range throws
+        ''' OverflowException.
+        ''' </summary>
+        Dim lg As Byte
+        Dim ly As Byte
+        Dim ty As Short
+        Dim color As Byte
+        Dim x1 As Double
+        Dim y1 As Double
+        Dim kaku As Short
+    End Structure
+    '=========================================================================
+    Structure Ten
+        Dim lg As Byte
+        Dim ly As Byte
+        Dim color As Byte
+        Dim x1 As Double
+        Dim y1 As Double
+    End Structure
+    '=========================================================================
+    Structure Sen
+        Dim lg As Byte
+        Dim ly As Byte
+        ''' <summary>
+        ''' Here ty is a Byte, while Ten_Mark stores it as a Short.
+        ''' </summary>
+        Dim ty As Byte
+        Dim color As Byte
+        Dim x1 As Double
+        Dim y1 As Double
+        Dim x2 As Double
+        Dim y2 As Double
+        Dim lw As Short
+    End Structure
+    '=========================================================================
+    Structure En
+        Dim lg As Byte
+        Dim ly As Byte
+        Dim ty As Byte
+        Dim color As Byte
+        Dim x1 As Double
+        Dim y1 As Double
+        Dim hankei As Double
+        Dim lw As Short
+    End Structure
+    '=========================================================================
+    Structure Enko
+        Dim lg As Byte
+        Dim ly As Byte
+        Dim ty As Byte
+        Dim color As Byte
+        Dim x1 As Double
+        Dim y1 As Double
+        Dim hankei As Double
+        Dim S_kaku As Double
+        Dim E_kaku As Double
+        Dim Henpei As Double
+        Dim Katamuki As Double
+        Dim lw As Short
+    End Structure
+    '=========================================================================
+    Structure Daen
+        ''' <summary>
+        ''' Same fields and types as Enko.
+        ''' </summary>
+        Dim lg As Byte
+        Dim ly As Byte
+        Dim ty As Byte
+        Dim color As Byte
+        Dim x1 As Double
+        Dim y1 As Double
+        Dim hankei As Double
+        Dim S_kaku As Double
+        Dim E_kaku As Double
+        Dim Henpei As Double
+        Dim Katamuki As Double
+        Dim lw As Short
+    End Structure
+    '=========================================================================
+    Structure Daenko
+        ''' <summary>
+        ''' Same fields and types as Enko and Daen.
+        ''' </summary>
+        Dim lg As Byte
+        Dim ly As Byte
+        Dim ty As Byte
+        Dim color As Byte
+        Dim x1 As Double
+        Dim y1 As Double
+        Dim hankei As Double
+        Dim S_kaku As Double
+        Dim E_kaku As Double
+        Dim Henpei As Double
+        Dim Katamuki As Double
+        Dim lw As Short
+    End Structure
+    '=========================================================================
+    '2004.02.10
+    Structure Moji_Areey
+        Dim strFont As String   'フォント名
+        Dim Type As Short             '文字タイプ
+    End Structure
+    '=========================================================================
+    Structure Point
+        Dim dblX As Double      '点のX座標
+        Dim dblY As Double      '点のY座標
+    End Structure
+End Module
