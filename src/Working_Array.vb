@@ -10,7 +10,7 @@ Module Working_Array
     ''' </summary>
     Public strWbuff As New StringBuilder
     Public strWbuffSolid As New StringBuilder
-    Public CL As New jwc_tenp_read
+    Public CL As New Jww_Gaihen
     Public JwwColor As New GetJwwRegistColor
     Public JwwSunpo As New GetJwwRegistSunpo
     Public udtColorNo As Integer

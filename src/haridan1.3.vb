@@ -305,44 +305,44 @@ Partial Friend Class haridan1
         dblHikidashi_0(0, 1) = CL.Kiten_Y + dblHanare
 
         dblHikidashi_0(1, 0) = CL.Kiten_X
-        dblHikidashi_0(1, 1) = dblTen_0(0, 1) + TSUKIDASHI * hs(CShort(glg + 1))
+        dblHikidashi_0(1, 1) = dblTen_0(0, 1) + Sunpou.TSUKIDASHI * CL.hs(CShort(CL.glg + 1))
 
         dblHikidashi_0(2, 0) = dblHikidashi_0(0, 0) + Val(strState(0, 0))
         dblHikidashi_0(2, 1) = dblHikidashi_0(0, 1)
 
         dblHikidashi_0(3, 0) = dblHikidashi_0(2, 0)
-        dblHikidashi_0(3, 1) = dblTen_0(2, 1) + TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_0(3, 1) = dblTen_0(2, 1) + Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
 
         dblHikidashi_0(4, 0) = dblHikidashi_0(2, 0) + Val(strState(0, 1))
         dblHikidashi_0(4, 1) = dblHikidashi_0(0, 1)
 
         dblHikidashi_0(5, 0) = dblHikidashi_0(4, 0)
-        dblHikidashi_0(5, 1) = dblTen_0(2, 1) + TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_0(5, 1) = dblTen_0(2, 1) + Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
 
         '左横
         dblHikidashi_1(0, 0) = dblHariShiage(1, 0)
         dblHikidashi_1(0, 1) = dblTen_7(0, 1)
 
         dblHikidashi_1(1, 0) = dblTen_1(0, 0)
-        dblHikidashi_1(1, 1) = dblTen_1(0, 1) - TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_1(1, 1) = dblTen_1(0, 1) - Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
 
         dblHikidashi_1(2, 0) = dblHikidashi_1(0, 0) + Val(strState(0, 3))
         dblHikidashi_1(2, 1) = dblHikidashi_1(0, 1) - dblHanare
 
         dblHikidashi_1(3, 0) = dblTen_1(1, 0)
-        dblHikidashi_1(3, 1) = dblTen_1(1, 1) - TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_1(3, 1) = dblTen_1(1, 1) - Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
 
         dblHikidashi_1(4, 0) = dblTen_1(2, 0)
         dblHikidashi_1(4, 1) = dblHikidashi_1(0, 1) - dblHanare
 
         dblHikidashi_1(5, 0) = dblTen_1(2, 0)
-        dblHikidashi_1(5, 1) = dblTen_1(2, 1) - TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_1(5, 1) = dblTen_1(2, 1) - Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
 
         dblHikidashi_1(6, 0) = dblTen_1(3, 0)
         dblHikidashi_1(6, 1) = dblHikidashi_1(0, 1)
 
         dblHikidashi_1(7, 0) = dblTen_1(3, 0)
-        dblHikidashi_1(7, 1) = dblTen_1(3, 1) - TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_1(7, 1) = dblTen_1(3, 1) - Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
 
         'シアー
         dblHikidashi_2(0, 0) = dblTen_1(0, 0)
@@ -350,20 +350,20 @@ Partial Friend Class haridan1
         dblHikidashi_2(0, 1) = dblTen_1(0, 1)
 
         dblHikidashi_2(1, 0) = dblTen_2(0, 0)
-        dblHikidashi_2(1, 1) = dblTen_2(0, 1) - TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_2(1, 1) = dblTen_2(0, 1) - Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
 
         dblHikidashi_2(2, 0) = dblTen_1(3, 0)
         dblHikidashi_2(2, 1) = dblTen_1(3, 1)
 
         dblHikidashi_2(3, 0) = dblTen_2(1, 0)
-        dblHikidashi_2(3, 1) = dblTen_2(1, 1) - TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_2(3, 1) = dblTen_2(1, 1) - Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
 
 
         '下左１
         dblHikidashi_3(0, 0) = CL.Kiten_X - Val(strHaridan_2_State(0, 1)) - dblHanare
         dblHikidashi_3(0, 1) = CL.Kiten_Y
 
-        dblHikidashi_3(1, 0) = dblTen_3(0, 0) - TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_3(1, 0) = dblTen_3(0, 0) - Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
         dblHikidashi_3(1, 1) = dblTen_3(0, 1)
 
         dblHikidashi_3(2, 0) = dblHikidashi_3(0, 0)
@@ -381,7 +381,7 @@ Partial Friend Class haridan1
         dblHikidashi_4(0, 0) = CL.Kiten_X - dblHanare - Val(strState(0, 3))
         dblHikidashi_4(0, 1) = CL.Kiten_Y
 
-        dblHikidashi_4(1, 0) = dblTen_4(0, 0) - TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_4(1, 0) = dblTen_4(0, 0) - Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
         dblHikidashi_4(1, 1) = dblTen_4(0, 1)
 
         dblHikidashi_4(2, 0) = CL.Kiten_X - Val(strHaridan_2_State(0, 4)) - Val(strState(0, 3))
@@ -399,7 +399,7 @@ Partial Friend Class haridan1
         dblHikidashi_5(0, 0) = CL.Kiten_X - dblHanare - Val(strState(0, 3))
         dblHikidashi_5(0, 1) = dblTen_5(0, 1)
 
-        dblHikidashi_5(1, 0) = dblTen_5(0, 0) - TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_5(1, 0) = dblTen_5(0, 0) - Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
         dblHikidashi_5(1, 1) = dblTen_5(0, 1)
 
         dblHikidashi_5(2, 0) = dblHikidashi_5(0, 0)
@@ -417,7 +417,7 @@ Partial Friend Class haridan1
         dblHikidashi_6(0, 0) = dblSurabu_Upper(1, 0) + dblHanare
         dblHikidashi_6(0, 1) = CL.Kiten_Y
 
-        dblHikidashi_6(1, 0) = dblTen_6(0, 0) + TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_6(1, 0) = dblTen_6(0, 0) + Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
         dblHikidashi_6(1, 1) = dblTen_6(0, 1)
 
         dblHikidashi_6(2, 0) = dblHikidashi_6(0, 0)
@@ -436,7 +436,7 @@ Partial Friend Class haridan1
         dblHikidashi_7(0, 1) = dblKabeShiage(1, 1) - dblHanare
 
         dblHikidashi_7(1, 0) = dblTen_7(0, 0)
-        dblHikidashi_7(1, 1) = dblTen_7(0, 1) - TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_7(1, 1) = dblTen_7(0, 1) - Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
 
         dblHikidashi_7(2, 0) = dblTen_7(1, 0)
         dblHikidashi_7(2, 1) = dblHikidashi_7(0, 1)
@@ -472,7 +472,7 @@ Partial Friend Class haridan1
         dblHikidashi_8(0, 0) = dblHariShiage(2, 0) + dblHanare
         dblHikidashi_8(0, 1) = dblTen_8(0, 1)
 
-        dblHikidashi_8(1, 0) = dblTen_8(0, 0) + TSUKIDASHI * hs(glg + 1)
+        dblHikidashi_8(1, 0) = dblTen_8(0, 0) + Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
         dblHikidashi_8(1, 1) = dblTen_8(0, 1)
 
         dblHikidashi_8(2, 0) = dblHikidashi_8(0, 0)
@@ -483,7 +483,7 @@ Partial Friend Class haridan1
 
         ' "##,##0" adds thousands separators and rounds to whole numbers, so "12345.6" shows as
         ' "12,346". Labels 12 and 16 keep the raw text.
-        If ShowComma = 1 Then
+        If Sunpou.ShowComma = 1 Then
 
             ' This reads Textbox(intCount) for every index up to UBound(strMoji), so that control
             ' array needs at least as many entries.
@@ -519,11 +519,11 @@ Partial Friend Class haridan1
                     ' When Moji_Ichi returns True, the text is right-aligned to end at the first
                     ' tick. Otherwise X comes from dblMoji_X.
                     If Moji_Ichi(strMoji(intCount), dblTen_0, 0, 1, "x") Then
-                        dblMoji(intCount, 0) = dblTen_0(1, 0) - Mojiretsu_Haba_Calc(strMoji(intCount), MOJINO)
+                        dblMoji(intCount, 0) = dblTen_0(1, 0) - Mojiretsu_Haba_Calc(strMoji(intCount), Sunpou.MOJINO)
                     Else
                         dblMoji(intCount, 0) = dblMoji_X
                     End If
-                    dblMoji(intCount, 1) = dblTen_0(0, 1) + HANARE * hs(glg + 1)
+                    dblMoji(intCount, 1) = dblTen_0(0, 1) + Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 0
 
                 Case 1
@@ -532,28 +532,28 @@ Partial Friend Class haridan1
                     Else
                         dblMoji(intCount, 0) = dblMoji_X
                     End If
-                    dblMoji(intCount, 1) = dblTen_0(1, 1) + HANARE * hs(glg + 1)
+                    dblMoji(intCount, 1) = dblTen_0(1, 1) + Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 0
 
                 Case 2
                     If Moji_Ichi(strMoji(intCount), dblTen_1, 1, 2, "x") Then
                         ' This centres the text over the span strState(0, 2). For a span of 600
                         ' and a text width of 200, the text starts 200 in from the tick.
-                        dblMoji(intCount, 0) = dblTen_1(1, 0) - (Mojiretsu_Haba_Calc(strMoji(intCount), MOJINO) - Val(strState(0, 2))) / 2
-                        dblMoji(intCount, 1) = dblTen_1(1, 1) + HANARE * hs(glg + 1)
+                        dblMoji(intCount, 0) = dblTen_1(1, 0) - (Mojiretsu_Haba_Calc(strMoji(intCount), Sunpou.MOJINO) - Val(strState(0, 2))) / 2
+                        dblMoji(intCount, 1) = dblTen_1(1, 1) + Sunpou.HANARE * CL.hs(CL.glg + 1)
                     Else
                         dblMoji(intCount, 0) = dblMoji_X
-                        dblMoji(intCount, 1) = dblTen_1(1, 1) + HANARE * hs(glg + 1)
+                        dblMoji(intCount, 1) = dblTen_1(1, 1) + Sunpou.HANARE * CL.hs(CL.glg + 1)
                     End If
                     bytMoji_Houkou(intCount) = 0
 
                 Case 3
                     If Moji_Ichi(strMoji(intCount), dblTen_1, 0, 1, "x") Then
-                        dblMoji(intCount, 0) = dblTen_1(0, 0) - Mojiretsu_Haba_Calc(strMoji(intCount), MOJINO)
+                        dblMoji(intCount, 0) = dblTen_1(0, 0) - Mojiretsu_Haba_Calc(strMoji(intCount), Sunpou.MOJINO)
                     Else
                         dblMoji(intCount, 0) = dblMoji_X
                     End If
-                    dblMoji(intCount, 1) = dblTen_1(0, 1) + HANARE * hs(glg + 1)
+                    dblMoji(intCount, 1) = dblTen_1(0, 1) + Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 0
 
                 Case 4
@@ -562,16 +562,16 @@ Partial Friend Class haridan1
                     Else
                         dblMoji(intCount, 0) = dblMoji_X
                     End If
-                    dblMoji(intCount, 1) = dblTen_1(2, 1) + HANARE * hs(glg + 1)
+                    dblMoji(intCount, 1) = dblTen_1(2, 1) + Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 0
 
                 Case 18
                     If Moji_Ichi(strMoji(intCount), dblTen_2, 0, 1, "x") Then
-                        dblMoji(intCount, 0) = dblTen_2(0, 0) - (Mojiretsu_Haba_Calc(strMoji(intCount), MOJINO) - Val(strState(0, 18))) / 2
-                        dblMoji(intCount, 1) = dblTen_2(0, 1) + HANARE * hs(glg + 1)
+                        dblMoji(intCount, 0) = dblTen_2(0, 0) - (Mojiretsu_Haba_Calc(strMoji(intCount), Sunpou.MOJINO) - Val(strState(0, 18))) / 2
+                        dblMoji(intCount, 1) = dblTen_2(0, 1) + Sunpou.HANARE * CL.hs(CL.glg + 1)
                     Else
                         dblMoji(intCount, 0) = dblMoji_X
-                        dblMoji(intCount, 1) = dblTen_2(0, 1) + HANARE * hs(glg + 1)
+                        dblMoji(intCount, 1) = dblTen_2(0, 1) + Sunpou.HANARE * CL.hs(CL.glg + 1)
                     End If
                     bytMoji_Houkou(intCount) = 0
 
@@ -581,16 +581,16 @@ Partial Friend Class haridan1
                     Else
                         dblMoji(intCount, 1) = dblMoji_Y
                     End If
-                    dblMoji(intCount, 0) = dblTen_3(0, 0) - HANARE * hs(glg + 1)
+                    dblMoji(intCount, 0) = dblTen_3(0, 0) - Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 1
 
                 Case 9
                     If Moji_Ichi(strMoji(intCount), dblTen_3, 1, 2, "y") Then
-                        dblMoji(intCount, 1) = dblTen_3(1, 1) - Mojiretsu_Haba_Calc(strMoji(intCount), MOJINO)
+                        dblMoji(intCount, 1) = dblTen_3(1, 1) - Mojiretsu_Haba_Calc(strMoji(intCount), Sunpou.MOJINO)
                     Else
                         dblMoji(intCount, 1) = dblMoji_Y
                     End If
-                    dblMoji(intCount, 0) = dblTen_3(1, 0) - HANARE * hs(glg + 1)
+                    dblMoji(intCount, 0) = dblTen_3(1, 0) - Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 1
 
                 Case 7 '20110206
@@ -599,7 +599,7 @@ Partial Friend Class haridan1
                     Else
                         dblMoji(intCount, 1) = dblMoji_Y
                     End If
-                    dblMoji(intCount, 0) = dblTen_4(0, 0) - HANARE * hs(glg + 1)
+                    dblMoji(intCount, 0) = dblTen_4(0, 0) - Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 1
 
                 Case 17
@@ -608,7 +608,7 @@ Partial Friend Class haridan1
                     Else
                         dblMoji(intCount, 1) = dblMoji_Y
                     End If
-                    dblMoji(intCount, 0) = dblTen_4(1, 0) - HANARE * hs(glg + 1)
+                    dblMoji(intCount, 0) = dblTen_4(1, 0) - Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 1
 
                 Case 5
@@ -617,16 +617,16 @@ Partial Friend Class haridan1
                     Else
                         dblMoji(intCount, 1) = dblMoji_Y
                     End If
-                    dblMoji(intCount, 0) = dblTen_5(0, 0) - HANARE * hs(glg + 1)
+                    dblMoji(intCount, 0) = dblTen_5(0, 0) - Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 1
 
                 Case 6
                     If Moji_Ichi(strMoji(intCount), dblTen_5, 1, 2, "y") Then
-                        dblMoji(intCount, 1) = dblTen_5(2, 1) - Mojiretsu_Haba_Calc(strMoji(intCount), MOJINO)
+                        dblMoji(intCount, 1) = dblTen_5(2, 1) - Mojiretsu_Haba_Calc(strMoji(intCount), Sunpou.MOJINO)
                     Else
                         dblMoji(intCount, 1) = dblMoji_Y
                     End If
-                    dblMoji(intCount, 0) = dblTen_5(2, 0) - HANARE * hs(glg + 1)
+                    dblMoji(intCount, 0) = dblTen_5(2, 0) - Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 1
 
                 Case 10
@@ -635,16 +635,16 @@ Partial Friend Class haridan1
                     Else
                         dblMoji(intCount, 1) = dblMoji_Y
                     End If
-                    dblMoji(intCount, 0) = dblTen_6(0, 0) - HANARE * hs(glg + 1)
+                    dblMoji(intCount, 0) = dblTen_6(0, 0) - Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 1
 
                 Case 11
                     If Moji_Ichi(strMoji(intCount), dblTen_6, 1, 2, "y") Then
-                        dblMoji(intCount, 1) = dblTen_6(2, 1) - Mojiretsu_Haba_Calc(strMoji(intCount), MOJINO)
+                        dblMoji(intCount, 1) = dblTen_6(2, 1) - Mojiretsu_Haba_Calc(strMoji(intCount), Sunpou.MOJINO)
                     Else
                         dblMoji(intCount, 1) = dblMoji_Y
                     End If
-                    dblMoji(intCount, 0) = dblTen_6(1, 0) - HANARE * hs(glg + 1)
+                    dblMoji(intCount, 0) = dblTen_6(1, 0) - Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 1
 
                     '張間FL追加20110519
@@ -672,17 +672,17 @@ Partial Friend Class haridan1
                 Case 16
                     ' The 100 is added unscaled, unlike the HANARE offset on Y.
                     dblMoji(intCount, 0) = dblFL_Mark(0, 0) + 100
-                    dblMoji(intCount, 1) = dblFL_Mark(0, 1) + HANARE * hs(glg + 1)
+                    dblMoji(intCount, 1) = dblFL_Mark(0, 1) + Sunpou.HANARE * CL.hs(CL.glg + 1)
 
                     bytMoji_Houkou(intCount) = 0
 
                 Case 21
                     If Moji_Ichi(strMoji(intCount), dblTen_7, 0, 1, "x") Then
-                        dblMoji(intCount, 0) = dblTen_7(0, 0) - Mojiretsu_Haba_Calc(strMoji(intCount), MOJINO)
+                        dblMoji(intCount, 0) = dblTen_7(0, 0) - Mojiretsu_Haba_Calc(strMoji(intCount), Sunpou.MOJINO)
                     Else
                         dblMoji(intCount, 0) = dblMoji_X
                     End If
-                    dblMoji(intCount, 1) = dblTen_7(0, 1) + HANARE * hs(glg + 1)
+                    dblMoji(intCount, 1) = dblTen_7(0, 1) + Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 0
 
                 ' Labels 22 and 24 go below the line by hch(MOJINO), while 21, 23 and 25 go above
@@ -691,19 +691,19 @@ Partial Friend Class haridan1
                 Case 22
                     Moji_Ichi(strMoji(intCount), dblTen_7, 1, 2, "x")
                     dblMoji(intCount, 0) = dblMoji_X
-                    dblMoji(intCount, 1) = dblTen_7(0, 1) - hch(MOJINO) * hs(glg + 1)
+                    dblMoji(intCount, 1) = dblTen_7(0, 1) - CL.hch(Sunpou.MOJINO) * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 0
 
                 Case 23
                     Moji_Ichi(strMoji(intCount), dblTen_7, 2, 3, "x")
                     dblMoji(intCount, 0) = dblMoji_X
-                    dblMoji(intCount, 1) = dblTen_7(0, 1) + HANARE * hs(glg + 1)
+                    dblMoji(intCount, 1) = dblTen_7(0, 1) + Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 0
 
                 Case 24
                     Moji_Ichi(strMoji(intCount), dblTen_7, 3, 4, "x")
                     dblMoji(intCount, 0) = dblMoji_X
-                    dblMoji(intCount, 1) = dblTen_7(0, 1) - hch(MOJINO) * hs(glg + 1)
+                    dblMoji(intCount, 1) = dblTen_7(0, 1) - CL.hch(Sunpou.MOJINO) * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 0
 
                 Case 25
@@ -712,13 +712,13 @@ Partial Friend Class haridan1
                     Else
                         dblMoji(intCount, 0) = dblMoji_X
                     End If
-                    dblMoji(intCount, 1) = dblTen_7(0, 1) + HANARE * hs(glg + 1)
+                    dblMoji(intCount, 1) = dblTen_7(0, 1) + Sunpou.HANARE * CL.hs(CL.glg + 1)
                     bytMoji_Houkou(intCount) = 0
 
                 Case 26
                     Moji_Ichi(strMoji(intCount), dblTen_8, 1, 0, "y")
-                    dblMoji(intCount, 0) = dblTen_8(1, 0) - HANARE * hs(glg + 1)
-                    dblMoji(intCount, 1) = dblTen_8(1, 1) - Mojiretsu_Haba_Calc(strMoji(intCount), MOJINO)
+                    dblMoji(intCount, 0) = dblTen_8(1, 0) - Sunpou.HANARE * CL.hs(CL.glg + 1)
+                    dblMoji(intCount, 1) = dblTen_8(1, 1) - Mojiretsu_Haba_Calc(strMoji(intCount), Sunpou.MOJINO)
                     bytMoji_Houkou(intCount) = 1
 
             End Select

@@ -85,19 +85,19 @@ Partial Friend Class haridan1
                 Case 0
                     If strMoji(ii) = 0 Then
                     Else
-                        Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_0, ii, ii + 1, HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
+                        Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_0, ii, ii + 1, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
                         If blnSurabu_Hazure = False Then
-                            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_0, 2, 3, HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
+                            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_0, 2, 3, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
                         End If
                     End If
                 ' Segment 4-5 exists only in the blnSurabu_Hazure case, matching the extra lower
                 ' slab points 4 and 5 used above.
                 Case 2, 4
                     If blnSurabu_Hazure = True Then
-                        Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_0, ii, ii + 1, HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
+                        Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_0, ii, ii + 1, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
                     End If
                 Case Else
-                    Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_0, ii, ii + 1, HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
+                    Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_0, ii, ii + 1, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
             End Select
         Next ii
         For ii = 0 To UBound(dblHikidashi_1) - 1 Step 2
@@ -106,30 +106,30 @@ Partial Friend Class haridan1
             If TextBox3.Text = 0 And TextBox4.Text = 0 Then
                 Exit For
             End If
-            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_1, ii, ii + 1, HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
+            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_1, ii, ii + 1, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
         Next ii
         For ii = 0 To UBound(dblHikidashi_2) - 1 Step 2
-            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_2, ii, ii + 1, HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
+            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_2, ii, ii + 1, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
         Next ii
         For ii = 0 To UBound(dblHikidashi_3) - 1 Step 2
-            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_3, ii, ii + 1, HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
+            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_3, ii, ii + 1, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
         Next ii
         For ii = 0 To UBound(dblHikidashi_4) - 1 Step 2
-            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_4, ii, ii + 1, HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
+            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_4, ii, ii + 1, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
         Next ii
         For ii = 0 To UBound(dblHikidashi_5) - 1 Step 2
-            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_5, ii, ii + 1, HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
+            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_5, ii, ii + 1, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
         Next ii
         For ii = 0 To UBound(dblHikidashi_6) - 1 Step 2
-            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_6, ii, ii + 1, HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
+            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_6, ii, ii + 1, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
         Next ii
         For ii = 0 To UBound(dblHikidashi_7) - 1 Step 2
-            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_7, ii, ii + 1, HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
+            Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_7, ii, ii + 1, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
         Next ii
         ' Leader 8 is drawn only for a nonzero TextBox25. Blank text counts as zero.
         If Val(TextBox25.Text) <> 0 Then
             For ii = 0 To UBound(dblHikidashi_8) - 1 Step 2
-                Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_8, ii, ii + 1, HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
+                Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_8, ii, ii + 1, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
             Next ii
         End If
         '---------------------------------------------------------------------------------------------
