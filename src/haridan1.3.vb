@@ -505,7 +505,9 @@ Partial Friend Class haridan1
                 End Select
             Next
         Else
-            strMoji(intCount) = Textbox(intCount).Text
+            For intCount = 0 To UBound(strMoji)
+                strMoji(intCount) = Textbox(intCount).Text
+            Next
 
         End If
 

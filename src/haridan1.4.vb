@@ -28,8 +28,8 @@ Partial Friend Class haridan1
 		' selected item text. Both offsets are captured first, so overwriting column 0 does not
 		' change the input for column 1. Example: angle 90 and offset (1, 0) give (0, 1) plus
 		' Kiten.
-		dblTarget(0, 0) = (Math.Cos(CDbl(CStr(Microsoft.VisualBasic.Compatibility.VB6.GetItemString(Combo3, Combo3.SelectedIndex))) * dblPai / 180) * dblX_haku - Math.Sin(CDbl(CStr(Microsoft.VisualBasic.Compatibility.VB6.GetItemString(Combo3, Combo3.SelectedIndex))) * dblPai / 180) * dblY_haku) + CL.Kiten_X
-		dblTarget(0, 1) = (Math.Sin(CDbl(CStr(Microsoft.VisualBasic.Compatibility.VB6.GetItemString(Combo3, Combo3.SelectedIndex))) * dblPai / 180) * dblX_haku + Math.Cos(CDbl(CStr(Microsoft.VisualBasic.Compatibility.VB6.GetItemString(Combo3, Combo3.SelectedIndex))) * dblPai / 180) * dblY_haku) + CL.Kiten_Y
+		dblTarget(0, 0) = (Math.Cos(Val(Microsoft.VisualBasic.Compatibility.VB6.GetItemString(Combo3, Combo3.SelectedIndex)) * dblPai / 180) * dblX_haku - Math.Sin(Val(Microsoft.VisualBasic.Compatibility.VB6.GetItemString(Combo3, Combo3.SelectedIndex)) * dblPai / 180) * dblY_haku) + CL.Kiten_X
+		dblTarget(0, 1) = (Math.Sin(Val(Microsoft.VisualBasic.Compatibility.VB6.GetItemString(Combo3, Combo3.SelectedIndex)) * dblPai / 180) * dblX_haku + Math.Cos(Val(Microsoft.VisualBasic.Compatibility.VB6.GetItemString(Combo3, Combo3.SelectedIndex)) * dblPai / 180) * dblY_haku) + CL.Kiten_Y
 		
 		Afaine_Calc = True
 	End Function
