@@ -828,7 +828,7 @@ Partial Friend Class haridan1
                 Next
 
                 '張間フラグライン、FL追加
-                For intCount = 0 To UBound(dblMoji) - 1
+                For intCount = 0 To UBound(dblMoji)
                     Dummy = Hanten_Moji_Calc(dblMoji, intCount)
                 Next
 
@@ -936,7 +936,7 @@ Partial Friend Class haridan1
                 Next
 
                 '張間フラグライン、FL追加
-                For intCount = 0 To UBound(dblMoji) - 1
+                For intCount = 0 To UBound(dblMoji)
                     ' Labels are rotated with the same Kaiten_Calc as the points, though they were
                     ' mirrored with Hanten_Moji_Calc.
                     Dummy = Kaiten_Calc(dblMoji, intCount)
