@@ -246,7 +246,7 @@ Class Jww_Gaihen
                                     ' cn0 writes into the hcw, hch and hcd arrays, so those header
                                     ' lines must come before it. The line also needs at least five
                                     ' fields.
-                                    gcn = Mid(buff, 3)
+                                    gcn = Mid(buff, 3, 1)
                                     gMoji = Split(buff, " ")
                                     hcw(0) = gMoji(1)
                                     hch(0) = gMoji(2)
