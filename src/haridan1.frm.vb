@@ -190,12 +190,12 @@ Partial Friend Class haridan1
                 udtBeam(UBound(udtBeam)).dblHight = typEachSplit(3)
             Loop
 
-			For Index_Number = 0 To UBound(udtBeam)
+			' The placeholder udtBeam(0) has no name and is left out, so the combo lines up with
+			' udtBeam from index 1.
+			For Index_Number = 1 To UBound(udtBeam)
 				Combo6.Items.Add(udtBeam(Index_Number).strName)
 			Next Index_Number
 
-			' This drops the placeholder's item so the combo lines up with udtBeam from index 1.
-			Combo6.Items.RemoveAt(0)
 			Label40.Visible = True
 			Combo6.Enabled = True
 
