@@ -54,7 +54,7 @@ Partial Friend Class haridan2
         For i As Integer = 0 To 18
             Label1 = New System.Windows.Forms.Label
             Label1.Location = New System.Drawing.Point(12 + (i \ 10) * 260, 15 + (i Mod 10) * 27)
-            Label1.Size = New System.Drawing.Size(160, 13)
+            Label1.AutoSize = True
             Label1.Text = strCaption(i)
             Textbox(i).Location = New System.Drawing.Point(175 + (i \ 10) * 260, 12 + (i Mod 10) * 27)
             Textbox(i).Size = New System.Drawing.Size(65, 19)
