@@ -59,6 +59,7 @@ Public Class FormTests
                      Field("fileNameComboBox").Text = Path.Combine(s.Folder, "beams.txt")
                      CType(Field("openSaveButton"), Button).PerformClick()
                  End Sub)
+        s.Form.CommonDialog1Open.InitialDirectory = s.Folder
         s.Form.Command5.PerformClick()
     End Sub
 

@@ -16,6 +16,7 @@ Friend Class Session
     Public ReadOnly Messages As New List(Of String)
     Public Form As haridan1
     Private ReadOnly Replies As New Queue(Of Action(Of Form))
+    Private ReadOnly Answered As New HashSet(Of Form)
     Private WithEvents Clock As New System.Windows.Forms.Timer With {.Interval = 50}
 
     ''' <summary>Runs a test's steps on a UI thread of their own, so that no form, timer or quit outlives them.</summary>
@@ -76,8 +77,8 @@ Friend Class Session
     End Function
 
     ''' <summary>
-    ''' Answers the next dialog that opens: Reply gets its form. A dialog that no reply waits for is
-    ''' cancelled, so that a test fails instead of waiting.
+    ''' Answers the next dialog that opens (the topmost): Reply gets its form. A dialog that no reply
+    ''' waits for is cancelled, so that a test fails instead of waiting.
     ''' </summary>
     Public Sub Answer(ByVal Reply As Action(Of Form))
         Replies.Enqueue(Reply)
@@ -88,11 +89,13 @@ Friend Class Session
     End Sub
 
     Private Sub Clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clock.Tick
-        For Each Dialog As Form In Application.OpenForms
-            If Dialog.Modal AndAlso Dialog.Visible Then
+        For Each Dialog As Form In Application.OpenForms.Cast(Of Form)().Reverse()
+            If Dialog.Modal AndAlso Dialog.Visible AndAlso Answered.Add(Dialog) Then
                 Dim Text = Dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 If Text IsNot Nothing Then Messages.Add(CStr(Text.GetValue(Dialog)))
-                If Replies.Count > 0 Then Replies.Dequeue()(Dialog) Else Dialog.DialogResult = DialogResult.Cancel
+                ' answered after this tick, so that a dialog the answer opens is answered in turn
+                Dim Reply As Action(Of Form) = If(Replies.Count > 0, Replies.Dequeue(), Sub(d) d.DialogResult = DialogResult.Cancel)
+                Dialog.BeginInvoke(Reply, Dialog)
                 Exit For
             End If
         Next
