@@ -113,12 +113,6 @@ Friend Class Session
         Return Numbers(Line.Substring(3, Line.IndexOf(""""c) - 3))
     End Function
 
-    ''' <summary>The numbers of the line after the first line that is Tag.</summary>
-    Public Function After(ByVal Tag As String) As Double()
-        Dim Lines As String() = Drawing()
-        Return Numbers(Lines(Array.IndexOf(Lines, Tag) + 1))
-    End Function
-
     Public Shared Function Numbers(ByVal Line As String) As Double()
         Return Line.Split({" "c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(n) Double.Parse(n)).ToArray()
     End Function
