@@ -89,6 +89,8 @@ Friend Class Session
     End Sub
 
     Private Sub Clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clock.Tick
+        ' Mono shows a file dialog's one form each time, so a closed dialog is answered anew when shown again
+        Answered.RemoveWhere(Function(d) Not d.Visible)
         For Each Dialog As Form In Application.OpenForms.Cast(Of Form)().Reverse()
             If Dialog.Modal AndAlso Dialog.Visible AndAlso Answered.Add(Dialog) Then
                 Dim Text = Dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
