@@ -159,9 +159,10 @@ Partial Friend Class haridan1
 		' blnLoad stays False until the whole file has been read and the combo filled.
 		blnLoad = False
 
-		' This keeps only the placeholder entry, so the old list is dropped even if the new file
-		' is rejected.
+		' This keeps only the placeholder entry and empties the combo, so the old list is dropped
+		' even if the new file is rejected.
 		ReDim Preserve udtBeam(0)
+		Combo6.Items.Clear()
 
 		Try
 			Free_Number = FreeFile()

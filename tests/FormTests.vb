@@ -51,9 +51,10 @@ Public Class FormTests
                     End Sub)
     End Sub
 
-    ''' <summary>Loads a list of two beams through 梁データ読込, typing its name into the file dialog.</summary>
-    Private Shared Sub LoadBeams(ByVal s As Session, ByVal Header As String)
-        File.WriteAllLines("beams.txt", {Header, "G1" & vbTab & "-50" & vbTab & "300" & vbTab & "600", "G2" & vbTab & "100" & vbTab & "250" & vbTab & "500"})
+    ''' <summary>Loads a list through 梁データ読込, typing its name into the file dialog. Each beam is "name level width height"; with none given, G1 and G2.</summary>
+    Private Shared Sub LoadBeams(ByVal s As Session, ByVal Header As String, ByVal ParamArray Beams() As String)
+        If Beams.Length = 0 Then Beams = {"G1 -50 300 600", "G2 100 250 500"}
+        File.WriteAllLines("beams.txt", {Header}.Concat(Beams.Select(Function(b) b.Replace(" ", vbTab))))
         s.Answer(Sub(Dialog)
                      Dim Field = Function(Name As String) CType(GetType(FileDialog).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(s.Form.CommonDialog1Open), Control)
                      Field("fileNameComboBox").Text = Path.Combine(s.Folder, "beams.txt")
@@ -97,7 +98,7 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub ClearBeams_UnlocksTheSizes()
+    Public Sub ClearBeams_UnlocksTheSizesAndTheNextListReplacesTheOld()
         Session.Run(Sub(s)
                         Dim f = s.Open()
                         LoadBeams(s, "梁記号")
@@ -105,6 +106,10 @@ Public Class FormTests
                         f.Command6.PerformClick()
                         Assert.Equal({"梁データをクリアします。宜しいか？。"}, s.Messages)
                         Assert.False(f.TextBox2.ReadOnly OrElse f.TextBox12.ReadOnly OrElse f.Combo6.Enabled)
+                        LoadBeams(s, "梁記号", "C1 -30 350 700")
+                        Assert.Equal({"C1"}, f.Combo6.Items.Cast(Of String)())
+                        f.Combo6.SelectedIndex = f.Combo6.Items.Count - 1
+                        Assert.Equal({"C1", "350", "700", "30"}, {f.TextBox12.Text, f.TextBox2.Text, f.TextBox5.Text, f.TextBox7.Text})
                     End Sub)
     End Sub
 
