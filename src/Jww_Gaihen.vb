@@ -181,6 +181,7 @@ Class Jww_Gaihen
         Enko_count = 0
         Daen_count = 0
         Daenko_count = 0
+        fl = False
 
         ' Each Get_* appends at UBound + 1. Reallocating to a single empty slot makes the first
         ' stored item land at index 1, so each count equals its last index.

@@ -18,6 +18,10 @@ Public Class JwCadTests
                         Assert.Equal(0, Val(CL.gcn))
                         Assert.Equal({"4", "5", "0.25"}, {CL.hcw(0), CL.hch(0), CL.hcd(0)})
                         Assert.Equal(2, CL.line_count)
+                        ' a second file read by the same instance takes its own header
+                        File.WriteAllLines("jw2.txt", {"hp1 9 9 300 70", "#", " 0 0 10 5"})
+                        Assert.True(CL.Read("jw2.txt"))
+                        Assert.Equal({300.0, 70.0, 1}, {CL.Kiten_X, CL.Kiten_Y, CL.line_count})
                     End Sub)
     End Sub
 
