@@ -207,11 +207,13 @@ Partial Friend Class haridan1
 				End If
 				' For example, 3500 - 200 - 1000 - 20 = 2280.
 				TextBox15.Text = CStr(Val(TextBox14.Text) - Val(TextBox7.Text) - Val(TextBox5.Text) - i)
-			Case 20
+			Case "TextBox20"
+				' A lower floor of 0 clears the storey height, so box 15 measures down from box 16's FL.
 				If Val(TextBox20.Text) = 0 Then
 					TextBox14.Text = ""
 				End If
-			' These boxes have no dependants, so a change here recomputes nothing.
+			' These boxes have no dependants, so a change here recomputes nothing. Box 20 is taken
+			' by the Case above.
 			Case "TextBox12", "TextBox13", "TextBox15", "TextBox16", "TextBox20"
 			Case "TextBox21", "TextBox22", "TextBox23", "TextBox24", "TextBox25"
 				' A zero in box 23 clears the four parts around it instead of spreading a

@@ -125,6 +125,9 @@ Public Class FormTests
                         Assert.Equal({"820", "800", "2480"}, {f.TextBox17.Text, f.TextBox19.Text, f.TextBox15.Text})
                         f.TextBox26.Text = "50"
                         Assert.Equal("2450", f.TextBox15.Text)
+                        ' a lower floor of 0 clears the storey height, so 15 measures down from box 16's FL
+                        f.TextBox20.Text = "0"
+                        Assert.Equal({"", "-1050"}, {f.TextBox14.Text, f.TextBox15.Text})
                         ' 23 splits the rest of 18 evenly between 21 and 25; 0 clears the four around it
                         f.TextBox23.Text = "200"
                         Assert.Equal({"115", "115"}, {f.TextBox21.Text, f.TextBox25.Text})
