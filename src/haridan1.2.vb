@@ -456,9 +456,9 @@ Partial Friend Class haridan1
 			End If
 		End If
 
-		' Box 8 must not be below box 10 (defaults 150 and 70 pass). Unlike Val, CDbl throws on
-		' text that is not numeric.
-		If CDbl(strState(0, 8)) - CDbl(strState(0, 10)) < 0 Then
+		' Box 8 must not be below box 10 (defaults 150 and 70 pass). Box 10 may be blank, which Val
+		' reads as 0. Unlike Val, CDbl throws on text that is not numeric.
+		If CDbl(strState(0, 8)) - Val(strState(0, 10)) < 0 Then
 			MsgBox("【左側床レベル≦右側床レベル】が作成条件です。反転で処理してください。", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, Me.Text)
 			TextBox8.Focus()
 			blnError = True

@@ -53,7 +53,7 @@ Partial Friend Class haridan1
         ' Taken when the slab underside reaches past the beam's right finish face. Example: 1000 +
         ' 500 = 1500 against 600 + 50 = 650, so point 4 sits at Kiten_X + 650 and point 5 at
         ' Kiten_X + 650 + 850, the same X as point 2.
-        If strState(0, 0) + Val(strState(0, 1)) > Val(strState(0, 2)) + Val(strState(0, 4)) Then
+        If Val(strState(0, 0)) + Val(strState(0, 1)) > Val(strState(0, 2)) + Val(strState(0, 4)) Then
             dblSurabu_Lower(2, 0) = CL.Kiten_X + Val(strState(0, 0)) + Val(strState(0, 1))
 
             ' Points 4 and 5 are written only on this branch. On the other branch they keep

@@ -83,7 +83,7 @@ Partial Friend Class haridan1
                 ' draws it, so it is not emitted twice. When strMoji(0) is zero, segments 0-1 and
                 ' 2-3 are both left out unless blnSurabu_Hazure is True.
                 Case 0
-                    If strMoji(ii) = 0 Then
+                    If Val(strMoji(ii)) = 0 Then
                     Else
                         Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_0, ii, ii + 1, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分
                         If blnSurabu_Hazure = False Then
@@ -103,7 +103,7 @@ Partial Friend Class haridan1
         For ii = 0 To UBound(dblHikidashi_1) - 1 Step 2
             ' When both TextBox3 and TextBox4 are zero, this leaves the loop before its first
             ' segment, so leader 1 is not drawn at all.
-            If TextBox3.Text = 0 And TextBox4.Text = 0 Then
+            If Val(TextBox3.Text) = 0 And Val(TextBox4.Text) = 0 Then
                 Exit For
             End If
             Write_Datas.Append(Write_Data_Set_Sen(dblHikidashi_1, ii, ii + 1, Sunpou.HIKIDASHIColor - 1, CL.glt - 1, 1)) '引き出し線部分

@@ -57,10 +57,9 @@ Partial Friend Class haridan1
 
 
             If blnSurabu_Dansa = True Then
-                ' With Option Strict Off, the label text is converted to a number here, so
-                ' non-numeric text throws. If it is zero and not Hazure, no dblTen_0 points are
-                ' written.
-                If strMoji(0) = 0 Then
+                ' Val reads blank label text as zero. If it is zero and not Hazure, no dblTen_0
+                ' points are written.
+                If Val(strMoji(0)) = 0 Then
                     If blnSurabu_Hazure = False Then
                     Else
                     .Append(Write_Data_Set_Ten(dblTen_0, 1, UBound(dblTen_0)))
@@ -75,14 +74,14 @@ Partial Friend Class haridan1
 
             End If
 
-            ' CDbl throws on blank or non-numeric text, while Val elsewhere reads those as 0. The
-            ' two flags give "01" points 1-3, "10" points 0-2, "00" none, and "11" all.
-            If CDbl(TextBox3.Text) = 0 Then
+            ' Val reads blank or non-numeric text as 0, as elsewhere. The two flags give "01"
+            ' points 1-3, "10" points 0-2, "00" none, and "11" all.
+            If Val(TextBox3.Text) = 0 Then
                 aaa = "0"
             Else
                 aaa = "1"
             End If
-            If CDbl(TextBox4.Text) = 0 Then
+            If Val(TextBox4.Text) = 0 Then
                 bbb = "0"
             Else
                 bbb = "1"
@@ -108,7 +107,7 @@ Partial Friend Class haridan1
 
             ' No dblTen_5 points are written when TextBox6 is zero. The matching labels 5 and 6
             ' are skipped in the same way.
-            If CDbl(TextBox6.Text) <> 0 Then
+            If Val(TextBox6.Text) <> 0 Then
                 .Append(Write_Data_Set_Ten(dblTen_5, 0, UBound(dblTen_5)))
             End If
 
@@ -190,7 +189,7 @@ Partial Friend Class haridan1
                     Else
                         Select Case inti
                             Case 0
-                                If strMoji(inti) = 0 Then
+                                If Val(strMoji(inti)) = 0 Then
                                     blnMOji_ICHI = False
                                 Else
                                     blnMOji_ICHI = True
@@ -198,7 +197,7 @@ Partial Friend Class haridan1
                             Case 1
                                 ' Or evaluates both sides, so strMoji(1) is converted to a number
                                 ' even when blnSurabu_Hazure is False.
-                                If blnSurabu_Hazure = False Or strMoji(inti) = 0 Then
+                                If blnSurabu_Hazure = False Or Val(strMoji(inti)) = 0 Then
                                     blnMOji_ICHI = False
                                 Else
                                     blnMOji_ICHI = True

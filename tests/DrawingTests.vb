@@ -61,6 +61,23 @@ Public Class DrawingTests
                     End Sub)
     End Sub
 
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1)>
+    <InlineData(3)>
+    <InlineData(4)>
+    <InlineData(6)>
+    <InlineData(10)>
+    Public Sub Draw_TakesABlankSizeAsZero(ByVal Box As Integer)
+        Session.Run(Sub(s)
+                        Dim f = s.Open()
+                        f.Controls.Find("TextBox" & Box, True)(0).Text = ""
+                        s.Answer(DialogResult.Yes)
+                        f.Command1.PerformClick()
+                        Assert.NotNull(s.Drawing())
+                    End Sub)
+    End Sub
+
     <Fact>
     Public Sub Draw_WritesTheChosenColoursTypesAndTextType()
         Session.Run(Sub(s)
