@@ -419,7 +419,7 @@ Partial Friend Class haridan1
 		Next
 		'値チェック
 		For i = 0 To 15
-			If strHaridan_2_State(0, i) <= 0 Then
+			If Val(strHaridan_2_State(0, i)) <= 0 Then
 				MsgBox("不正な値です。", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, Me.Text)
 				haridan2.Show()
 				haridan2.Textbox(i).Focus()

@@ -19,19 +19,20 @@ Public Class InputCheckTests
     End Sub
 
     <Theory>
-    <InlineData(15)>
-    <InlineData(16)>
-    Public Sub Draw_RefusesADetailedGapOfZeroAndShowsTheSettings(ByVal Line As Integer)
+    <InlineData(15, "0")>
+    <InlineData(16, "0")>
+    <InlineData(1, "")>
+    Public Sub Draw_RefusesADetailedValueNotAboveZeroAndShowsTheSettings(ByVal Line As Integer, ByVal Value As String)
         Session.Run(Sub(s)
                         Dim Values = File.ReadAllLines("haridan2.dat")
-                        Values(Line) = "0"
+                        Values(Line) = Value
                         File.WriteAllLines("haridan2.dat", Values)
                         Dim f = s.Open()
                         s.Answer(DialogResult.OK)
                         f.Command1.PerformClick()
                         Assert.Equal({"不正な値です。"}, s.Messages)
                         Dim Settings = Application.OpenForms.OfType(Of haridan2)().Single()
-                        Assert.Equal("0", Settings.Textbox(Line - 1).Text)
+                        Assert.Equal(Value, Settings.Textbox(Line - 1).Text)
                         Assert.Null(s.Drawing())
                     End Sub)
     End Sub
