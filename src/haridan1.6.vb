@@ -439,8 +439,8 @@ Partial Friend Class haridan1
     End Function
 
     ''' <summary>
-    ''' Only 0 and 1 are mapped. For indexes 0, 1, 3 and 4, any other input (including 2 or 3 from
-    ''' Moji_Hanten_Calc) returns the Byte default of 0.
+    ''' Turns each of the four directions by the rotation, including 2 and 3 from
+    ''' Moji_Hanten_Calc.
     ''' </summary>
     Public Function Moji_Kaiten(ByVal Moji_Houkou As Byte) As Byte
         Select Case Combo3.SelectedIndex
@@ -454,6 +454,10 @@ Partial Friend Class haridan1
 
                     Case 1
                         Moji_Kaiten = 3
+                    Case 2
+                        Moji_Kaiten = 0
+                    Case 3
+                        Moji_Kaiten = 1
 
                 End Select
             Case 1
@@ -463,6 +467,10 @@ Partial Friend Class haridan1
                         Moji_Kaiten = 3
                     Case 1
                         Moji_Kaiten = 0
+                    Case 2
+                        Moji_Kaiten = 1
+                    Case 3
+                        Moji_Kaiten = 2
                 End Select
             Case 2
                 Moji_Kaiten = Moji_Houkou
@@ -475,6 +483,10 @@ Partial Friend Class haridan1
 
                     Case 1
                         Moji_Kaiten = 2
+                    Case 2
+                        Moji_Kaiten = 3
+                    Case 3
+                        Moji_Kaiten = 0
                 End Select
 
         End Select

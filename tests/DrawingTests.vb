@@ -58,6 +58,10 @@ Public Class DrawingTests
                         Session.Near({1000, 1800, 1000, -1120}, Session.Numbers(s.Drawing()(4)))
                         ' the depth's text, upright before, now runs along X
                         Session.Near({112.5, 870, 100, 0}, s.Label("1,000"))
+                        ' mirrored through the base point as well: the text, pointing down then, turns to -X
+                        s.Open().Combo2.SelectedIndex = 2
+                        s.Form.Command1.PerformClick()
+                        Session.Near({1887.5, 130, -100, 0}, s.Label("1,000"))
                     End Sub)
     End Sub
 
