@@ -247,7 +247,7 @@ Partial Friend Class haridan1
         dblTen_5(2, 0) = dblTen_5(0, 0)
         dblTen_5(2, 1) = dblTen_5(1, 1) - Val(strState(0, 6))
 
-        dblTen_6(0, 0) = CL.Kiten_X + Val(strHaridan_2_State(0, 9)) + Val(strState(0, 2)) + Val(strState(0, 3))
+        dblTen_6(0, 0) = CL.Kiten_X + Val(strHaridan_2_State(0, 9)) + Val(strState(0, 2)) + Val(strState(0, 4))
         dblTen_6(0, 1) = CL.Kiten_Y
         dblTen_6(1, 0) = dblTen_6(0, 0)
         dblTen_6(1, 1) = dblTen_6(0, 1) - Val(strState(0, 10))
@@ -369,7 +369,7 @@ Partial Friend Class haridan1
         dblHikidashi_3(2, 0) = dblHikidashi_3(0, 0)
         dblHikidashi_3(2, 1) = dblTen_3(1, 1)
 
-        dblHikidashi_3(3, 0) = dblTen_3(1, 0)
+        dblHikidashi_3(3, 0) = dblHikidashi_3(1, 0)
         dblHikidashi_3(3, 1) = dblTen_3(1, 1)
 
         dblHikidashi_3(4, 0) = dblHikidashi_3(0, 0)

@@ -216,6 +216,7 @@ Partial Friend Class haridan1
                                 Sunpou_Sen = Write_Data_Set_Sunpo(dblTen_0, 1, 2)
                             Case 2
                                 If Val(TextBox3.Text) = 0 And Val(TextBox4.Text) = 0 Then
+                                    bln_Flg = True
                                 Else
                                     Sunpou_Sen = Write_Data_Set_Sunpo(dblTen_1, 1, 2)
                                 End If

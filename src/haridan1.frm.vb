@@ -241,8 +241,9 @@ Partial Friend Class haridan1
 		Dim ButtonReply As Short
 
 		ButtonReply = MsgBox("梁データをクリアします。宜しいか？。", MsgBoxStyle.YesNo, Me.Text)
-		' This keeps only the placeholder.
+		' Yes keeps only the placeholder; No leaves the list and the locked boxes as they are.
 		If ButtonReply = MsgBoxResult.Yes Then ReDim Preserve udtBeam(0)
+		If ButtonReply = MsgBoxResult.No Then Exit Sub
 
 		TextBox2.ReadOnly = False
 		TextBox5.ReadOnly = False
