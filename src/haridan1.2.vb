@@ -212,9 +212,8 @@ Partial Friend Class haridan1
 				If Val(TextBox20.Text) = 0 Then
 					TextBox14.Text = ""
 				End If
-			' These boxes have no dependants, so a change here recomputes nothing. Box 20 is taken
-			' by the Case above.
-			Case "TextBox12", "TextBox13", "TextBox15", "TextBox16", "TextBox20"
+			' These boxes have no dependants, so a change here recomputes nothing.
+			Case "TextBox12", "TextBox13", "TextBox15", "TextBox16"
 			Case "TextBox21", "TextBox22", "TextBox23", "TextBox24", "TextBox25"
 				' A zero in box 23 clears the four parts around it instead of spreading a
 				' remainder.
