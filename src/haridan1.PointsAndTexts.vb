@@ -46,8 +46,8 @@ Partial Friend Class haridan1
     End Function
     Public Sub All_Write_Data_Set_Ten()
 
-        Dim aaa As String
-        Dim bbb As String
+        Dim strShiage_Left_Flg As String
+        Dim strShiage_Right_Flg As String
 
         With Write_Data_Ten
             ' The point colour is written once, before all points.
@@ -77,17 +77,17 @@ Partial Friend Class haridan1
             ' Val reads blank or non-numeric text as 0, as elsewhere. The two flags give "01"
             ' points 1-3, "10" points 0-2, "00" none, and "11" all.
             If Val(TextBox3.Text) = 0 Then
-                aaa = "0"
+                strShiage_Left_Flg = "0"
             Else
-                aaa = "1"
+                strShiage_Left_Flg = "1"
             End If
             If Val(TextBox4.Text) = 0 Then
-                bbb = "0"
+                strShiage_Right_Flg = "0"
             Else
-                bbb = "1"
+                strShiage_Right_Flg = "1"
             End If
 
-            Select Case aaa & bbb
+            Select Case strShiage_Left_Flg & strShiage_Right_Flg
                 Case "01"
                     .Append(Write_Data_Set_Ten(dblTen_1, 1, 3))
                 Case "00"
@@ -128,15 +128,15 @@ Partial Friend Class haridan1
 
         Dim bln_Flg As Boolean = False
         Dim blnMOji_ICHI As Boolean
-        Dim MLOG As Short
+        Dim intMojiSyu As Short
         Dim inti As Short
 
 
         ' With no selection, CL.gcn is used. Otherwise index 0 becomes cn1.
         If Combo1.SelectedIndex = -1 Then
-            MLOG = CL.gcn
+            intMojiSyu = CL.gcn
         Else
-            MLOG = Combo1.SelectedIndex + 1
+            intMojiSyu = Combo1.SelectedIndex + 1
         End If
 
         For inti = 0 To UBound(strMoji)
@@ -156,7 +156,7 @@ Partial Friend Class haridan1
                             .Append(">")
                             .Append(ControlChars.NewLine)
                             .Append("cn")
-                            .Append(CStr(MLOG))
+                            .Append(CStr(intMojiSyu))
                             .Append(ControlChars.NewLine)
                             .Append("ch ")
                             .Append(CStr(dblMoji(inti, 0)))
