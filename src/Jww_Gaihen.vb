@@ -94,7 +94,7 @@ Class Jww_Gaihen
         Dim Katamuki As Double
         Dim lw As Short
     End Structure
-    Private Structure Moji_Areey
+    Private Structure Moji_Array
         Dim strFont As String
         Dim Type As Short
     End Structure
@@ -164,8 +164,8 @@ Class Jww_Gaihen
     Dim FullPass_File_name As String
     Dim gMoji
     Public gcn
-    Dim udtMoji As Moji_Areey
-    Dim gcn_Cokor As Short
+    Dim udtMoji As Moji_Array
+    Dim gcn_Color As Short
 
     Dim intFreeFile As Short
 
@@ -252,7 +252,7 @@ Class Jww_Gaihen
                                     hcw(0) = gMoji(1)
                                     hch(0) = gMoji(2)
                                     hcd(0) = gMoji(3)
-                                    gcn_Cokor = gMoji(4)
+                                    gcn_Color = gMoji(4)
                                 Case Else
                                     gcn = Mid(buff, 3)
                             End Select

@@ -100,7 +100,7 @@ Partial Friend Class haridan1
 		End With
 
 		If Working_Array.JwwColor.GetColor Then
-			blnColorCahngeMode = True
+			blnColorChangeMode = True
 			With Working_Array.JwwColor
 				strColor = ColorName(.JwwColorType.strColor01)
 				' Each of the three parts must convert to an integer from 0 to 255, or FromArgb
@@ -127,7 +127,7 @@ Partial Friend Class haridan1
 				Working_Array.BackColorType = System.Drawing.Color.FromArgb(CInt(strColor(0)), CInt(strColor(1)), CInt(strColor(2)))
 			End With
 		Else
-			blnColorCahngeMode = False
+			blnColorChangeMode = False
 		End If
 
 		For i = 0 To Check1.UBound

@@ -16,13 +16,13 @@ Partial Friend Class haridan1
 
 
 		strTemp = "000000"
-		Dim ColorName_Renamed(2) As String
+		Dim strColor(2) As String
 
 		strTemp = VB.Right(strTemp & strColorName, 6)
-		ColorName_Renamed(0) = "&H" & VB.Right(strTemp, 2)
-		ColorName_Renamed(1) = "&H" & Mid(strTemp, 3, 2)
-		ColorName_Renamed(2) = "&H" & VB.Left(strTemp, 2)
-		ColorName = ColorName_Renamed
+		strColor(0) = "&H" & VB.Right(strTemp, 2)
+		strColor(1) = "&H" & Mid(strTemp, 3, 2)
+		strColor(2) = "&H" & VB.Left(strTemp, 2)
+		ColorName = strColor
 
 
 	End Function
@@ -42,20 +42,20 @@ Partial Friend Class haridan1
 	'梁リスト読込コンボの設定を行っています。
 	Private Sub Combo6_SelectedIndexChanged(eventSender As Object, eventArgs As EventArgs) Handles Combo6.SelectedIndexChanged
 
-		Dim Slect As Integer
+		Dim intSelect As Integer
 
 		' Entry 0 of udtBeam is an empty placeholder and is removed from the combo, so combo index
 		' i maps to udtBeam(i + 1). With no selection the index is -1, which reads the
 		' placeholder.
-		Slect = Combo6.SelectedIndex + 1
-		TextBox2.Text = CStr(udtBeam(Slect).dblWide)
-		TextBox5.Text = CStr(udtBeam(Slect).dblHight)
+		intSelect = Combo6.SelectedIndex + 1
+		TextBox2.Text = CStr(udtBeam(intSelect).dblWide)
+		TextBox5.Text = CStr(udtBeam(intSelect).dblHeight)
 		' The level is shown without its sign.
-		TextBox7.Text = CStr(System.Math.Abs(udtBeam(Slect).dblLevel))
+		TextBox7.Text = CStr(System.Math.Abs(udtBeam(intSelect).dblLevel))
 
-		TextBox12.Text = udtBeam(Slect).strName
-		TextBox13.Text = CStr(udtBeam(Slect).dblWide)
-		TextBox19.Text = CStr(udtBeam(Slect).dblHight)
+		TextBox12.Text = udtBeam(intSelect).strName
+		TextBox13.Text = CStr(udtBeam(intSelect).dblWide)
+		TextBox19.Text = CStr(udtBeam(intSelect).dblHeight)
 
 	End Sub
 
@@ -188,7 +188,7 @@ Partial Friend Class haridan1
                 udtBeam(UBound(udtBeam)).dblLevel = typEachSplit(1)
                 udtBeam(UBound(udtBeam)).dblWide = typEachSplit(2)
 
-                udtBeam(UBound(udtBeam)).dblHight = typEachSplit(3)
+                udtBeam(UBound(udtBeam)).dblHeight = typEachSplit(3)
             Loop
 
 			' The placeholder udtBeam(0) has no name and is left out, so the combo lines up with

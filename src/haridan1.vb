@@ -160,7 +160,7 @@ Partial Class haridan1
     '****************************************************************
 
     '入力画面SW
-    Dim blnColorCahngeMode As Boolean
+    Dim blnColorChangeMode As Boolean
     ''' <summary>
     ''' This holds eleven slots, indices 0 to 10. Because it is declared As Object under Option
     ''' Strict Off, any value can be stored and its members are resolved only at run time.

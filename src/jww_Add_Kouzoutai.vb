@@ -6,7 +6,7 @@ Module jww_Add_Kouzoutai
     '=========================================================================
     Structure beam
         Dim dblWide As Double           '幅
-        Dim dblHight As Double          '高さ
+        Dim dblHeight As Double          '高さ
         Dim dblLevel As Double          'レベル
         ''' <summary>
         ''' Strings are Nothing in a new value until they are assigned.
@@ -114,7 +114,7 @@ Module jww_Add_Kouzoutai
     End Structure
     '=========================================================================
     '2004.02.10
-    Structure Moji_Areey
+    Structure Moji_Array
         Dim strFont As String   'フォント名
         Dim Type As Short             '文字タイプ
     End Structure

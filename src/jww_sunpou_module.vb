@@ -49,7 +49,7 @@ Module jww_sunpou_module
         Dim HIKIDASHI3 As Double '引出線3
         Dim KAKUDOHOJI As Short '角度の表示桁
         Dim DEGKETA As Short   '度の表示桁
-        Dim Object_Renamed As Short    '対象	(0=両端,1=片方)
+        Dim [Object] As Short          '対象	(0=両端,1=片方)
         Dim HENKOU As Short    '公差         (0=なし,1=あり)
         '９つの公差設定右側が加算される
         Dim ValueK0 As Double '公差0
