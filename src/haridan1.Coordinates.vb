@@ -738,98 +738,98 @@ Partial Friend Class haridan1
             Case -1, 0
             Case Else
                 For intCount = 0 To UBound(dblKizyun_Sen)
-                    Dummy = Hanten_Calc(dblKizyun_Sen, intCount)
+                    Hanten_Calc(dblKizyun_Sen, intCount)
                 Next
                 For intCount = 0 To UBound(dblSurabu_Upper)
-                    Dummy = Hanten_Calc(dblSurabu_Upper, intCount)
+                    Hanten_Calc(dblSurabu_Upper, intCount)
                 Next
                 For intCount = 0 To UBound(dblSurabu_Lower)
-                    Dummy = Hanten_Calc(dblSurabu_Lower, intCount)
+                    Hanten_Calc(dblSurabu_Lower, intCount)
                 Next
                 For intCount = 0 To UBound(dblKouzouHari)
-                    Dummy = Hanten_Calc(dblKouzouHari, intCount)
+                    Hanten_Calc(dblKouzouHari, intCount)
                 Next
                 For intCount = 0 To UBound(dblHariShiage)
-                    Dummy = Hanten_Calc(dblHariShiage, intCount)
+                    Hanten_Calc(dblHariShiage, intCount)
                 Next
                 For intCount = 0 To UBound(dblKouzouKabe)
-                    Dummy = Hanten_Calc(dblKouzouKabe, intCount)
+                    Hanten_Calc(dblKouzouKabe, intCount)
                 Next
                 For intCount = 0 To UBound(dblKabeShiage)
-                    Dummy = Hanten_Calc(dblKabeShiage, intCount)
+                    Hanten_Calc(dblKabeShiage, intCount)
                 Next
                 For intCount = 0 To UBound(dblHarisokoSolid)
-                    Dummy = Hanten_Calc(dblHarisokoSolid, intCount)
+                    Hanten_Calc(dblHarisokoSolid, intCount)
                 Next
                 For intCount = 0 To UBound(dblFL_Mark)
-                    Dummy = Hanten_Calc(dblFL_Mark, intCount)
+                    Hanten_Calc(dblFL_Mark, intCount)
                 Next
 
                 For intCount = 0 To UBound(dblTen_0)
-                    Dummy = Hanten_Calc(dblTen_0, intCount)
+                    Hanten_Calc(dblTen_0, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_1)
-                    Dummy = Hanten_Calc(dblTen_1, intCount)
+                    Hanten_Calc(dblTen_1, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_2)
-                    Dummy = Hanten_Calc(dblTen_2, intCount)
+                    Hanten_Calc(dblTen_2, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_3)
-                    Dummy = Hanten_Calc(dblTen_3, intCount)
+                    Hanten_Calc(dblTen_3, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_4)
-                    Dummy = Hanten_Calc(dblTen_4, intCount)
+                    Hanten_Calc(dblTen_4, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_5)
-                    Dummy = Hanten_Calc(dblTen_5, intCount)
+                    Hanten_Calc(dblTen_5, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_6)
-                    Dummy = Hanten_Calc(dblTen_6, intCount)
+                    Hanten_Calc(dblTen_6, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_7)
-                    Dummy = Hanten_Calc(dblTen_7, intCount)
+                    Hanten_Calc(dblTen_7, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_8)
-                    Dummy = Hanten_Calc(dblTen_8, intCount)
+                    Hanten_Calc(dblTen_8, intCount)
                 Next
 
                 For intCount = 0 To UBound(dblHozyosen_Left)
-                    Dummy = Hanten_Calc(dblHozyosen_Left, intCount)
+                    Hanten_Calc(dblHozyosen_Left, intCount)
                 Next
                 For intCount = 0 To UBound(dblHozyosen_Right)
-                    Dummy = Hanten_Calc(dblHozyosen_Right, intCount)
+                    Hanten_Calc(dblHozyosen_Right, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_0)
-                    Dummy = Hanten_Calc(dblHikidashi_0, intCount)
+                    Hanten_Calc(dblHikidashi_0, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_1)
-                    Dummy = Hanten_Calc(dblHikidashi_1, intCount)
+                    Hanten_Calc(dblHikidashi_1, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_2)
-                    Dummy = Hanten_Calc(dblHikidashi_2, intCount)
+                    Hanten_Calc(dblHikidashi_2, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_3)
-                    Dummy = Hanten_Calc(dblHikidashi_3, intCount)
+                    Hanten_Calc(dblHikidashi_3, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_4)
-                    Dummy = Hanten_Calc(dblHikidashi_4, intCount)
+                    Hanten_Calc(dblHikidashi_4, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_5)
-                    Dummy = Hanten_Calc(dblHikidashi_5, intCount)
+                    Hanten_Calc(dblHikidashi_5, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_6)
-                    Dummy = Hanten_Calc(dblHikidashi_6, intCount)
+                    Hanten_Calc(dblHikidashi_6, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_7)
-                    Dummy = Hanten_Calc(dblHikidashi_7, intCount)
+                    Hanten_Calc(dblHikidashi_7, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_8)
-                    Dummy = Hanten_Calc(dblHikidashi_8, intCount)
+                    Hanten_Calc(dblHikidashi_8, intCount)
                 Next
 
                 '張間フラグライン、FL追加
                 For intCount = 0 To UBound(dblMoji)
-                    Dummy = Hanten_Moji_Calc(dblMoji, intCount)
+                    Hanten_Moji_Calc(dblMoji, intCount)
                 Next
 
                 ' After mirroring, labels 12 and 13 take label 15's X, so the three stay in one
@@ -846,100 +846,100 @@ Partial Friend Class haridan1
             Case -1, 2
             Case Else
                 For intCount = 0 To UBound(dblKizyun_Sen)
-                    Dummy = Kaiten_Calc(dblKizyun_Sen, intCount)
+                    Kaiten_Calc(dblKizyun_Sen, intCount)
                 Next
                 For intCount = 0 To UBound(dblSurabu_Upper)
-                    Dummy = Kaiten_Calc(dblSurabu_Upper, intCount)
+                    Kaiten_Calc(dblSurabu_Upper, intCount)
                 Next
                 For intCount = 0 To UBound(dblSurabu_Lower)
-                    Dummy = Kaiten_Calc(dblSurabu_Lower, intCount)
+                    Kaiten_Calc(dblSurabu_Lower, intCount)
                 Next
                 For intCount = 0 To UBound(dblKouzouHari)
-                    Dummy = Kaiten_Calc(dblKouzouHari, intCount)
+                    Kaiten_Calc(dblKouzouHari, intCount)
                 Next
                 For intCount = 0 To UBound(dblHariShiage)
-                    Dummy = Kaiten_Calc(dblHariShiage, intCount)
+                    Kaiten_Calc(dblHariShiage, intCount)
                 Next
                 For intCount = 0 To UBound(dblKouzouKabe)
-                    Dummy = Kaiten_Calc(dblKouzouKabe, intCount)
+                    Kaiten_Calc(dblKouzouKabe, intCount)
                 Next
                 For intCount = 0 To UBound(dblKabeShiage)
-                    Dummy = Kaiten_Calc(dblKabeShiage, intCount)
+                    Kaiten_Calc(dblKabeShiage, intCount)
                 Next
                 For intCount = 0 To UBound(dblHarisokoSolid)
-                    Dummy = Kaiten_Calc(dblHarisokoSolid, intCount)
+                    Kaiten_Calc(dblHarisokoSolid, intCount)
                 Next
                 For intCount = 0 To UBound(dblFL_Mark)
-                    Dummy = Kaiten_Calc(dblFL_Mark, intCount)
+                    Kaiten_Calc(dblFL_Mark, intCount)
                 Next
 
                 For intCount = 0 To UBound(dblTen_0)
-                    Dummy = Kaiten_Calc(dblTen_0, intCount)
+                    Kaiten_Calc(dblTen_0, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_1)
-                    Dummy = Kaiten_Calc(dblTen_1, intCount)
+                    Kaiten_Calc(dblTen_1, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_2)
-                    Dummy = Kaiten_Calc(dblTen_2, intCount)
+                    Kaiten_Calc(dblTen_2, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_3)
-                    Dummy = Kaiten_Calc(dblTen_3, intCount)
+                    Kaiten_Calc(dblTen_3, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_4)
-                    Dummy = Kaiten_Calc(dblTen_4, intCount)
+                    Kaiten_Calc(dblTen_4, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_5)
-                    Dummy = Kaiten_Calc(dblTen_5, intCount)
+                    Kaiten_Calc(dblTen_5, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_6)
-                    Dummy = Kaiten_Calc(dblTen_6, intCount)
+                    Kaiten_Calc(dblTen_6, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_7)
-                    Dummy = Kaiten_Calc(dblTen_7, intCount)
+                    Kaiten_Calc(dblTen_7, intCount)
                 Next
                 For intCount = 0 To UBound(dblTen_8)
-                    Dummy = Kaiten_Calc(dblTen_8, intCount)
+                    Kaiten_Calc(dblTen_8, intCount)
                 Next
 
                 For intCount = 0 To UBound(dblHozyosen_Left)
-                    Dummy = Kaiten_Calc(dblHozyosen_Left, intCount)
+                    Kaiten_Calc(dblHozyosen_Left, intCount)
                 Next
                 For intCount = 0 To UBound(dblHozyosen_Right)
-                    Dummy = Kaiten_Calc(dblHozyosen_Right, intCount)
+                    Kaiten_Calc(dblHozyosen_Right, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_0)
-                    Dummy = Kaiten_Calc(dblHikidashi_0, intCount)
+                    Kaiten_Calc(dblHikidashi_0, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_1)
-                    Dummy = Kaiten_Calc(dblHikidashi_1, intCount)
+                    Kaiten_Calc(dblHikidashi_1, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_2)
-                    Dummy = Kaiten_Calc(dblHikidashi_2, intCount)
+                    Kaiten_Calc(dblHikidashi_2, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_3)
-                    Dummy = Kaiten_Calc(dblHikidashi_3, intCount)
+                    Kaiten_Calc(dblHikidashi_3, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_4)
-                    Dummy = Kaiten_Calc(dblHikidashi_4, intCount)
+                    Kaiten_Calc(dblHikidashi_4, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_5)
-                    Dummy = Kaiten_Calc(dblHikidashi_5, intCount)
+                    Kaiten_Calc(dblHikidashi_5, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_6)
-                    Dummy = Kaiten_Calc(dblHikidashi_6, intCount)
+                    Kaiten_Calc(dblHikidashi_6, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_7)
-                    Dummy = Kaiten_Calc(dblHikidashi_7, intCount)
+                    Kaiten_Calc(dblHikidashi_7, intCount)
                 Next
                 For intCount = 0 To UBound(dblHikidashi_8)
-                    Dummy = Kaiten_Calc(dblHikidashi_8, intCount)
+                    Kaiten_Calc(dblHikidashi_8, intCount)
                 Next
 
                 '張間フラグライン、FL追加
                 For intCount = 0 To UBound(dblMoji)
                     ' Labels are rotated with the same Kaiten_Calc as the points, though they were
                     ' mirrored with Hanten_Moji_Calc.
-                    Dummy = Kaiten_Calc(dblMoji, intCount)
+                    Kaiten_Calc(dblMoji, intCount)
                 Next
 
         End Select

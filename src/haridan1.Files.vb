@@ -96,10 +96,8 @@ Partial Friend Class haridan1
     Private Function IsHex(ByVal strString As String) As Boolean
 
         Try
-            Dim intValue As Integer
-
             ' Only a FormatException means false; other exceptions reach the caller.
-            intValue = Convert.ToInt32(strString, 16)
+            Convert.ToInt32(strString, 16)
             IsHex = True
         Catch ex As FormatException
             IsHex = False

@@ -98,7 +98,6 @@ Partial Friend Class haridan1
 	End Function
 	Public Function Kaiten_Calc(ByRef Taisyoten(,) As Double, ByVal intCount As Short) As Boolean
 		Dim youso(0, 1) As Double
-		Dim blnKekka As Boolean
 		Select Case Combo3.SelectedIndex
 			Case -1, 2
 				'処理なし
@@ -107,7 +106,7 @@ Partial Friend Class haridan1
 				' array and back.
 				youso(0, 0) = Taisyoten(intCount, 0)
 				youso(0, 1) = Taisyoten(intCount, 1)
-				blnKekka = Afaine_Calc(youso, intCount)
+				Afaine_Calc(youso, intCount)
 				Taisyoten(intCount, 0) = youso(0, 0)
 				Taisyoten(intCount, 1) = youso(0, 1)
 		End Select

@@ -268,9 +268,6 @@ Partial Class haridan1
     Dim dblMoji_Y As Double
     Dim blnMoji_Osamari As Boolean
 
-    'ダミー変数
-    Dim Dummy As Boolean
-
     Dim Sunpou_Sen As String 'データファイルに書き込む線文法
 
     'ダミーデータ
