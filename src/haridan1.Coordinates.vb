@@ -305,7 +305,7 @@ Partial Friend Class haridan1
         dblHikidashi_0(0, 1) = CL.Kiten_Y + dblHanare
 
         dblHikidashi_0(1, 0) = CL.Kiten_X
-        dblHikidashi_0(1, 1) = dblTen_0(0, 1) + Sunpou.TSUKIDASHI * CL.hs(CShort(CL.glg + 1))
+        dblHikidashi_0(1, 1) = dblTen_0(0, 1) + Sunpou.TSUKIDASHI * CL.hs(CL.glg + 1)
 
         dblHikidashi_0(2, 0) = dblHikidashi_0(0, 0) + Val(strState(0, 0))
         dblHikidashi_0(2, 1) = dblHikidashi_0(0, 1)

@@ -146,7 +146,7 @@ Partial Friend Class haridan1
 		Next i
 
 		' If the temp file cannot be read, the application ends here.
-		If CL.Read((Working_Array.strFoldName & "jwc_temp.txt")) = False Then
+		If CL.Read(Working_Array.strFoldName & "jwc_temp.txt") = False Then
 			Application.Exit()
 		Else
 
@@ -236,10 +236,10 @@ Partial Friend Class haridan1
 							TextBox21.Text = CStr(Val(TextBox18.Text) - (Val(TextBox22.Text) + Val(TextBox23.Text) + Val(TextBox24.Text) + Val(TextBox25.Text)))
 					End Select
 				Else
-					TextBox21.Text = CStr(0)
-					TextBox22.Text = CStr(0)
-					TextBox24.Text = CStr(0)
-					TextBox25.Text = CStr(0)
+					TextBox21.Text = "0"
+					TextBox22.Text = "0"
+					TextBox24.Text = "0"
+					TextBox25.Text = "0"
 				End If
 		End Select
 	End Sub
@@ -249,33 +249,33 @@ Partial Friend Class haridan1
 	''' 21 + 22 + 23 + 24 + 25 = 340 = box 18.
 	''' </summary>
 	Public Sub Syoki_Settei_1()
-		TextBox0.Text = CStr(200)
-		TextBox1.Text = CStr(200)
-		TextBox2.Text = CStr(300)
-		TextBox3.Text = CStr(20)
-		TextBox4.Text = CStr(20)
-		TextBox5.Text = CStr(1000)
-		TextBox6.Text = CStr(20)
-		TextBox7.Text = CStr(200)
-		TextBox8.Text = CStr(150)
-		TextBox9.Text = CStr(180)
-		TextBox10.Text = CStr(70)
-		TextBox11.Text = CStr(180)
+		TextBox0.Text = "200"
+		TextBox1.Text = "200"
+		TextBox2.Text = "300"
+		TextBox3.Text = "20"
+		TextBox4.Text = "20"
+		TextBox5.Text = "1000"
+		TextBox6.Text = "20"
+		TextBox7.Text = "200"
+		TextBox8.Text = "150"
+		TextBox9.Text = "180"
+		TextBox10.Text = "70"
+		TextBox11.Text = "180"
 		TextBox12.Text = "G14"
-		TextBox13.Text = CStr(300)
-		TextBox14.Text = CStr(3500)
-		TextBox15.Text = CStr(2580)
+		TextBox13.Text = "300"
+		TextBox14.Text = "3500"
+		TextBox15.Text = "2580"
 		TextBox16.Text = "2FL"
-		TextBox17.Text = CStr(1020)
-		TextBox18.Text = CStr(340)
-		TextBox19.Text = CStr(1000)
+		TextBox17.Text = "1020"
+		TextBox18.Text = "340"
+		TextBox19.Text = "1000"
 		TextBox20.Text = "1FL"
-		TextBox21.Text = CStr(70)
-		TextBox22.Text = CStr(10)
-		TextBox23.Text = CStr(180)
-		TextBox24.Text = CStr(10)
-		TextBox25.Text = CStr(70)
-		TextBox26.Text = CStr(10)
+		TextBox21.Text = "70"
+		TextBox22.Text = "10"
+		TextBox23.Text = "180"
+		TextBox24.Text = "10"
+		TextBox25.Text = "70"
+		TextBox26.Text = "10"
 	End Sub
 
 	''' <summary>

@@ -37,25 +37,25 @@ Partial Friend Class haridan2
     ''' 初期設定: the values used until haridan2.dat is saved; 0 to 15 must be above 0 for 作図.
     ''' </summary>
     Public Sub Syoki_Settei()
-        TextBox0.Text = CStr(300)
-        TextBox1.Text = CStr(1000)
-        TextBox2.Text = CStr(300)
-        TextBox3.Text = CStr(300)
-        TextBox4.Text = CStr(300)
-        TextBox5.Text = CStr(500)
-        TextBox6.Text = CStr(1000)
-        TextBox7.Text = CStr(300)
-        TextBox8.Text = CStr(150)
-        TextBox9.Text = CStr(500)
-        TextBox10.Text = CStr(300)
-        TextBox11.Text = CStr(300)
-        TextBox12.Text = CStr(300)
-        TextBox13.Text = CStr(200)
-        TextBox14.Text = CStr(250)
-        TextBox15.Text = CStr(250)
-        TextBox16.Text = CStr(300)
-        TextBox17.Text = CStr(500)
-        TextBox18.Text = CStr(300)
+        TextBox0.Text = "300"
+        TextBox1.Text = "1000"
+        TextBox2.Text = "300"
+        TextBox3.Text = "300"
+        TextBox4.Text = "300"
+        TextBox5.Text = "500"
+        TextBox6.Text = "1000"
+        TextBox7.Text = "300"
+        TextBox8.Text = "150"
+        TextBox9.Text = "500"
+        TextBox10.Text = "300"
+        TextBox11.Text = "300"
+        TextBox12.Text = "300"
+        TextBox13.Text = "200"
+        TextBox14.Text = "250"
+        TextBox15.Text = "250"
+        TextBox16.Text = "300"
+        TextBox17.Text = "500"
+        TextBox18.Text = "300"
     End Sub
 
     ''' <summary>
