@@ -241,7 +241,7 @@ Class Jww_Gaihen
                         Case "cn"
                             Select Case Mid(buff, 1, 3)
                                 ' The stored font text keeps everything from the quote onward.
-                                Case "cn" & Chr(&H22)
+                                Case "cn" & ControlChars.Quote
                                     udtMoji.strFont = Mid(buff, 3)
                                 Case "cn0"
                                     ' cn0 writes into the hcw, hch and hcd arrays, so those header

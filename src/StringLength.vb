@@ -18,9 +18,9 @@ Module StringLength
             Select Case strChar
                 ' A trailing CR or LF still leaves the gap on the character before it, since only
                 ' the last index skips its gap.
-                Case Chr(13) '改行時は文字幅に加算しない
-                Case Chr(10) '改行時は文字幅に加算しない
-                Case Chr(9) '文字ピッチ時は文字幅に加算しない
+                Case vbCr '改行時は文字幅に加算しない
+                Case vbLf '改行時は文字幅に加算しない
+                Case vbTab '文字ピッチ時は文字幅に加算しない
                 Case "\"
                     ' Val returns 0 for non-numeric text, so such widths add nothing.
                     dblWide = Val(str_hcw) / 2 + dblWide
