@@ -2,7 +2,6 @@ Imports VB = Microsoft.VisualBasic
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Partial Friend Class haridan1
     Inherits System.Windows.Forms.Form
-#Region " Windows フォーム デザイナで生成されたコード "
 
     ''' <summary>
     ''' Builds every point of the section detail from strState and strHaridan_2_State, places the
@@ -945,7 +944,5 @@ Partial Friend Class haridan1
         End Select
 
     End Sub
-
-#End Region
 
 End Class

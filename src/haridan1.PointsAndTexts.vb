@@ -6,22 +6,6 @@ Imports VB = Microsoft.VisualBasic
 Partial Friend Class haridan1
     Inherits System.Windows.Forms.Form
 
-#Region "Member Variables"
-
-   ' 変数指定
-
-   ' 共通関数のインスタンス作成----但し、メインでメンバー作成が望ましい
-
-   '1.0のバージョン----------------------------------------------ここから
-
-   '点取得
-
-   '文字取得
-
-#End Region
-#Region "Method"
-#End Region
-
     ''' <summary>
     ''' Points are appended straight to Write_Data_Ten, from intStart to intEnd inclusive, each as a
     ''' "z3" line and then "pt x y". The function never sets a return value, so a caller's Append of
