@@ -19,11 +19,7 @@ Friend Class Resources
     <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
     Friend Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
         Get
-            ' There is no lock, so concurrent first calls may each build a manager; the last one
-            ' stored is kept.
             If Object.ReferenceEquals(resourceMan, Nothing) Then
-                ' Created on first use. The name "haridan.Resources" must match the embedded
-                ' resource, or lookups throw MissingManifestResourceException.
                 Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("haridan.Resources", GetType(Resources).Assembly)
                 resourceMan = temp
             End If
@@ -34,7 +30,6 @@ Friend Class Resources
     <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
     Friend Shared Property Culture() As Global.System.Globalization.CultureInfo
         Get
-            ' Nothing means lookups follow the current UI culture.
             Return resourceCulture
         End Get
         Set

@@ -5,9 +5,6 @@ Imports System.Text
 ''' them.
 ''' </summary>
 Module Working_Array
-    ''' <summary>
-    ''' These buffers keep their text until Clear is called.
-    ''' </summary>
     Public strWbuff As New StringBuilder
     Public strWbuffSolid As New StringBuilder
     Public CL As New Jww_Gaihen
@@ -31,13 +28,7 @@ Module Working_Array
     Public udtSunpoColorHikidashiNo As Integer  '寸法線の引き出し先の色番号
     Public udtSunpoCnName As Integer    'レイヤーグループ名のカウンター
     Public udtDotColor As Integer   '図面内点の数　ポリゴン用
-    ''' <summary>
-    ''' Holds indexes 0 and 1 only.
-    ''' </summary>
     Public udtdblPoints(1) As Double   'ポリゴン座標用配列
-    ''' <summary>
-    ''' Eleven colours, at indexes 0 to 10.
-    ''' </summary>
     Public ColorType(10) As System.Drawing.Color
     Public udtlSunpoH As Double  '寸法の高さを内部変数化
 End Module

@@ -17,14 +17,10 @@ Partial Class haridan1
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     <System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
         If Disposing Then
-            ' components stays Nothing when the designer added nothing that needs it, so it is
-            ' checked before being disposed.
             If Not components Is Nothing Then
                 components.Dispose()
             End If
         End If
-        ' This runs whether Disposing is True or False, so the base form is released on both the
-        ' Dispose and the finalizer paths.
         MyBase.Dispose(Disposing)
     End Sub
     'Windows フォーム デザイナで必要です。
@@ -161,22 +157,10 @@ Partial Class haridan1
 
     '入力画面SW
     Dim blnColorChangeMode As Boolean
-    ''' <summary>
-    ''' This holds eleven slots, indices 0 to 10. Because it is declared As Object under Option
-    ''' Strict Off, any value can be stored and its members are resolved only at run time.
-    ''' </summary>
     Dim Jww_color(10) As Object
     Dim Sunpou As New jww_sunpou_module.Jww_Sunpou
 
-    ''' <summary>
-    ''' VB array bounds are inclusive upper indices, so (1, 1) gives two rows of two values. The
-    ''' same rule sizes every coordinate array below; for example, (5, 1) gives six rows.
-    ''' </summary>
     Dim dblKizyun_Sen(1, 1) As Double '基準通り芯線
-    ''' <summary>
-    ''' CL and CL_2 are created once, together with the form, so they are ready before any user
-    ''' input arrives.
-    ''' </summary>
     Dim CL As New Jww_Gaihen
     Dim CL_2 As New Jww_Moji_Houkou
 
@@ -189,9 +173,6 @@ Partial Class haridan1
 
     '基礎天端寸法のスラブ
     Dim dblKouzouHari(3, 1) As Double
-    ''' <summary>
-    ''' This has six rows, against four in dblKouzouHari above it.
-    ''' </summary>
     Dim dblHariShiage(5, 1) As Double
 
     '基礎天端寸法の壁
@@ -218,10 +199,6 @@ Partial Class haridan1
     ''' </summary>
     Dim strMoji(26) As String
     Dim dblMoji(26, 1) As Double
-    ''' <summary>
-    ''' Byte holds only 0 to 255, so assigning a negative or larger value here raises an overflow
-    ''' error.
-    ''' </summary>
     Dim bytMoji_Houkou(26) As Byte
     Dim strMojiStr(3) As String
 
@@ -233,9 +210,6 @@ Partial Class haridan1
     Dim dblHikidashi_4(5, 1) As Double
     Dim dblHikidashi_5(5, 1) As Double
     Dim dblHikidashi_6(5, 1) As Double
-    ''' <summary>
-    ''' This has twelve rows, 0 to 11, the most of any leader-line array here.
-    ''' </summary>
     Dim dblHikidashi_7(11, 1) As Double
     Dim dblHikidashi_8(3, 1) As Double
 
@@ -253,10 +227,6 @@ Partial Class haridan1
 
     'DAtaファイルに書き込むデータ
     Dim Write_Data_Sen As New System.Text.StringBuilder
-    ''' <summary>
-    ''' This builder is Public while the line and text builders beside it are private, so code
-    ''' outside this form can read or append point records.
-    ''' </summary>
     Public Write_Data_Ten As New System.Text.StringBuilder '点のデータ用
     Dim Write_Data_Moji As New System.Text.StringBuilder
 
@@ -282,22 +252,12 @@ Partial Class haridan1
     Dim udtBeam() As jww_Add_Kouzoutai.beam  '梁・桁配列から送られてきたデータ保存用
     Dim strBeamFile_Name As String
 
-    ''' <summary>
-    ''' Like every Boolean field here, this starts as False until code sets it.
-    ''' </summary>
     Dim blnLoad As Boolean
 
     '床伏図・平家伏図コントロール配列用
     Dim Textbox() As TextBox
 
-    ''' <summary>
-    ''' This has one row and 19 columns, 0 to 18, fewer than strState.
-    ''' </summary>
     Dim strHaridan_2_State(0, 18) As String
-    ''' <summary>
-    ''' This has one row and 27 columns, 0 to 26, the same count as the boxes _Check1_0 to
-    ''' _Check1_26.
-    ''' </summary>
     Dim strState(0, 26) As String
 
 

@@ -1,24 +1,13 @@
-''' <summary>
-''' These are value types, so assignment copies. Changing a copy taken from an array leaves the
-''' array element unchanged.
-''' </summary>
 Module jww_Add_Kouzoutai
     '=========================================================================
     Structure beam
         Dim dblWide As Double           '幅
         Dim dblHeight As Double          '高さ
         Dim dblLevel As Double          'レベル
-        ''' <summary>
-        ''' Strings are Nothing in a new value until they are assigned.
-        ''' </summary>
         Dim strName As String           '設計条件文字
     End Structure
     '=========================================================================
     Structure Ten_Mark
-        ''' <summary>
-        ''' Byte fields hold 0 to 255; assigning a value outside that range throws
-        ''' OverflowException.
-        ''' </summary>
         Dim lg As Byte
         Dim ly As Byte
         Dim ty As Short
@@ -39,9 +28,6 @@ Module jww_Add_Kouzoutai
     Structure Sen
         Dim lg As Byte
         Dim ly As Byte
-        ''' <summary>
-        ''' Here ty is a Byte, while Ten_Mark stores it as a Short.
-        ''' </summary>
         Dim ty As Byte
         Dim color As Byte
         Dim x1 As Double
@@ -78,9 +64,6 @@ Module jww_Add_Kouzoutai
     End Structure
     '=========================================================================
     Structure Daen
-        ''' <summary>
-        ''' Same fields and types as Enko.
-        ''' </summary>
         Dim lg As Byte
         Dim ly As Byte
         Dim ty As Byte
@@ -96,9 +79,6 @@ Module jww_Add_Kouzoutai
     End Structure
     '=========================================================================
     Structure Daenko
-        ''' <summary>
-        ''' Same fields and types as Enko and Daen.
-        ''' </summary>
         Dim lg As Byte
         Dim ly As Byte
         Dim ty As Byte

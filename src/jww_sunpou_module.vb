@@ -1,8 +1,4 @@
 Module jww_sunpou_module
-    ''' <summary>
-    ''' A new value has every numeric field at 0 and Font as Nothing, so Unit 0 matches none of the
-    ''' listed unit codes.
-    ''' </summary>
     Structure Jww_Sunpou
         Dim FILE As Short      '不要
         Dim SENSET As Short    '線設定
@@ -15,9 +11,6 @@ Module jww_sunpou_module
         '7=In
         '8=ft
         Dim SHOUSUUKETA As Short '小数点桁設定
-        ''' <summary>
-        ''' Uses codes 1 to 8 from the list above.
-        ''' </summary>
         Dim Unit As Short      '単位系　上記と同じ
         Dim Arrow As Short     '矢印設定 0=なし，1=サイズ法2=固定長法
         Dim MOJINO As Short    '文字設定
