@@ -33,17 +33,13 @@ Module StringLength
                         '文字数を２倍する
                         dblWide = Val(str_hcw) + dblWide
                         If i <> intM_Len Then
-                            If i <> intM_Len Then
-                                dblWide = Val(str_hcd) + dblWide
-                            End If
+                            dblWide = Val(str_hcd) + dblWide
                         End If
                     Else
                         '半角の場合
                         dblWide = Val(str_hcw) / 2 + dblWide
                         If i <> intM_Len Then
-                            If i <> intM_Len Then
-                                dblWide = Val(str_hcd) / 2 + dblWide
-                            End If
+                            dblWide = Val(str_hcd) / 2 + dblWide
                         End If
                     End If
             End Select

@@ -333,7 +333,6 @@ Partial Friend Class haridan1
     ''' </summary>
     Public Function Write_Data_Set_Sunpo(ByRef youso(,) As Double, ByRef int_Start As Short, ByRef int_End As Short) As String
 
-        Sunpou_Sen = ""
         Sunpou_Sen = CStr(youso(int_Start, 0)) & " " & _
                      CStr(youso(int_Start, 1)) & " " & _
                      CStr(youso(int_End, 0)) & " " & _

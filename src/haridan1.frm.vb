@@ -148,7 +148,6 @@ Partial Friend Class haridan1
 			.RestoreDirectory = False
 			.CheckFileExists = True
 			.CheckPathExists = True
-			.CheckPathExists = True
 		End With
 
 		With CommonDialog1Open
